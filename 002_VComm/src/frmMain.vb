@@ -1,0 +1,80 @@
+Public Class frmMain
+    ''' <summary>
+    ''' Declared As Object, so Panel_Init is bound late at run time. It holds only the most
+    ''' recently created panel.
+    ''' </summary>
+    Private p As Object
+    Dim pos As New Point
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Shared Sub Main()
+        Application.Run(New frmMain)
+    End Sub
+
+    Private Sub tabClient_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabClient.SelectedIndexChanged
+
+    End Sub
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        p = New BasePanels.News
+        p.Panel_Init(tabClient)
+        p = New BasePanels.Chat
+        p.Panel_Init(tabClient)
+
+    End Sub
+
+    Private Sub tabClient_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tabClient.MouseDown
+        Dim c As Control
+        Dim r As Rectangle
+        Dim curr As New TabPage
+        Dim i As Integer
+        ' Recorded for every button press, so Tear can find the tab under the most recent
+        ' click.
+        pos.X = e.X
+        pos.Y = e.Y
+        If e.Button = MouseButtons.Right Then
+            ContextMenu1.Show(tabClient, pos)
+        End If
+
+
+    End Sub
+    Private Sub Tear(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+        Dim frm As Form
+        Dim c As Control
+        Dim r As Rectangle
+        Dim curr As New TabPage
+        Dim i As Integer
+        For i = 0 To tabClient.TabCount - 1
+            r = tabClient.GetTabRect(i)
+            ' GetTabRect and the saved point both use tabClient coordinates, so a click
+            ' outside every tab header tears nothing off.
+            If r.Contains(pos) Then
+                frm = New Form
+                For Each c In tabClient.TabPages(i).Controls
+                    frm.Controls.Add(c)
+                Next
+                frm.Show()
+                Exit For
+            End If
+        Next
+
+    End Sub
+
+    Private Sub FormClose(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+        sender = Nothing
+
+    End Sub
+
+
+
+End Class
