@@ -60,10 +60,21 @@ Public Class frmMain
             ' outside every tab header tears nothing off.
             If r.Contains(pos) Then
                 frm = New Form
-                For Each c In tabClient.TabPages(i).Controls
+                For Each c In tabClient.TabPages(i).Controls.Cast(Of Control).ToArray()
                     frm.Controls.Add(c)
                 Next
                 frm.Show()
+                Exit For
+            End If
+        Next
+
+    End Sub
+
+    Private Sub CloseTab(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        Dim i As Integer
+        For i = 0 To tabClient.TabCount - 1
+            If tabClient.GetTabRect(i).Contains(pos) Then
+                tabClient.TabPages.RemoveAt(i)
                 Exit For
             End If
         Next
