@@ -24,8 +24,8 @@ namespace News
             // Anchoring all four edges makes the box grow and shrink with the page after this
             // one-time size copy.
             tbNews.Anchor = AnchorStyles.Left | AnchorStyles.Right | AnchorStyles.Top | AnchorStyles.Bottom;
-            tabHome.Controls.Add(tbNews);
             tab.TabPages.Add(tabHome);
+            tabHome.Controls.Add(tbNews);
         }
     }
 }

@@ -13,8 +13,8 @@ Public Class News
         ' Anchoring all four sides makes the box stretch with the page.
         tb.Anchor = AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top
 
-        page.Controls.Add(tb)
         tab.TabPages.Add(page)
+        page.Controls.Add(tb)
 
         ' This only clears the local variable; the page still holds the text box.
         tb = Nothing

@@ -7,7 +7,10 @@ public class NewsPanelBuilderTests
     [Fact]
     public void EachPanelInitAddsAnotherHomePageWithAFullSizeNewsBox()
     {
+        var frm = new Form();
         var tab = new TabControl { Width = 300, Height = 200 };
+        frm.Controls.Add(tab);
+        frm.Show();
         var builder = new NewsPanelBuilder();
         builder.Panel_Init(ref tab);
         builder.Panel_Init(ref tab);
@@ -22,5 +25,6 @@ public class NewsPanelBuilderTests
             Assert.Equal(tab.Size, tbNews.Size);
             Assert.Equal(AnchorStyles.Left | AnchorStyles.Right | AnchorStyles.Top | AnchorStyles.Bottom, tbNews.Anchor);
         }
+        frm.Dispose();
     }
 }

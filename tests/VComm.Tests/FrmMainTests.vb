@@ -33,6 +33,7 @@ Public Class FrmMainTests
     Public Sub LoadAddsTheHomeAndChatPanels()
         Assert.Equal({"Home", "Chat"}, Names(frm.tabClient.TabPages))
         Assert.Equal({"tbNews"}, Names(frm.tabClient.TabPages("Home").Controls))
+        Assert.Equal(frm.tabClient.Size, frm.tabClient.TabPages("Home").Controls("tbNews").Size)
         Assert.Equal({"tbChat", "tbSend"}, Names(frm.tabClient.TabPages("Chat").Controls))
     End Sub
 
