@@ -1,22 +1,5 @@
 Public Class BasePanelsTests
     <Fact>
-    Public Sub ChatLeavesAGapBetweenTheChatAndSendBoxes()
-        ' As frmMain's Load calls it: in a shown window, with the designer's tab height.
-        Using frm As New Form
-            Dim tab As New TabControl
-            tab.Height = 360
-            frm.Controls.Add(tab)
-            frm.Show()
-            Dim chat As New BasePanels.Chat
-            chat.Panel_Init(tab)
-            Dim page As TabPage = tab.TabPages("Chat")
-            Dim tbChat As Control = page.Controls("tbChat")
-            Dim tbSend As Control = page.Controls("tbSend")
-            Assert.Equal({0, 200, 240, 290}, {tbChat.Top, tbChat.Bottom, tbSend.Top, tbSend.Bottom})
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub TestMeAttachedToMouseDownShowsAMessageBox()
         Dim tab As New TabControl
         AddHandler tab.MouseDown, AddressOf BasePanels.events.TestMe

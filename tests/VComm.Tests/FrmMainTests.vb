@@ -34,7 +34,12 @@ Public Class FrmMainTests
         Assert.Equal({"Home", "Chat"}, Names(frm.tabClient.TabPages))
         Assert.Equal({"tbNews"}, Names(frm.tabClient.TabPages("Home").Controls))
         Assert.Equal(frm.tabClient.Size, frm.tabClient.TabPages("Home").Controls("tbNews").Size)
-        Assert.Equal({"tbChat", "tbSend"}, Names(frm.tabClient.TabPages("Chat").Controls))
+        Dim chat As TabPage = frm.tabClient.TabPages("Chat")
+        Assert.Equal({"tbChat", "tbSend"}, Names(chat.Controls))
+        ' The designer's tab height of 360 leaves a gap between the chat and send boxes.
+        Dim tbChat As Control = chat.Controls("tbChat")
+        Dim tbSend As Control = chat.Controls("tbSend")
+        Assert.Equal({0, 200, 240, 290}, {tbChat.Top, tbChat.Bottom, tbSend.Top, tbSend.Bottom})
     End Sub
 
     <Fact>
