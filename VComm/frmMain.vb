@@ -34,10 +34,6 @@ Public Class frmMain
     End Sub
 
     Private Sub tabClient_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tabClient.MouseDown
-        Dim c As Control
-        Dim r As Rectangle
-        Dim curr As New TabPage
-        Dim i As Integer
         ' Recorded for every button press, so Tear can find the tab under the most recent
         ' click.
         pos.X = e.X
@@ -52,7 +48,6 @@ Public Class frmMain
         Dim frm As Form
         Dim c As Control
         Dim r As Rectangle
-        Dim curr As New TabPage
         Dim i As Integer
         For i = 0 To tabClient.TabCount - 1
             r = tabClient.GetTabRect(i)
