@@ -3,7 +3,7 @@ Public Class frmMain
     ''' Declared As Object, so Panel_Init is bound late at run time. It holds only the most
     ''' recently created panel.
     ''' </summary>
-    Private p As Object
+    Private panel As Object
     Dim pos As New Point
 
     Public Sub New()
@@ -24,12 +24,12 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        p = New BasePanels.News
-        p.Panel_Init(tabClient)
-        p = New BasePanels.Chat
-        p.Panel_Init(tabClient)
+        panel = New BasePanels.News
+        panel.Panel_Init(tabClient)
+        panel = New BasePanels.Chat
+        panel.Panel_Init(tabClient)
 
     End Sub
 

@@ -3,7 +3,7 @@
 Public Class FrmMainTests
     Implements IDisposable
 
-    ' The main window as Sub Main starts it: Show runs Form1_Load.
+    ' The main window as Sub Main starts it: Show runs frmMain_Load.
     Private ReadOnly frm As New VComm.frmMain
 
     Public Sub New()
